@@ -1,0 +1,3 @@
+Public Class Help1
+
+End Class
