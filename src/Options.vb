@@ -5,12 +5,12 @@
 ''' </summary>
 Public Class Options
 
-    Private Sub RadioButtonAllSounds_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonAllSounds.CheckedChanged
+    Private Sub Sound_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonAllSounds.CheckedChanged, RadioButtonNoSound.CheckedChanged
         My.Settings.Sound = RadioButtonAllSounds.Checked
         My.Settings.Save()
     End Sub
 
-    Private Sub RadiobuttonAniOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadiobuttonAniOn.CheckedChanged
+    Private Sub Animation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadiobuttonAniOn.CheckedChanged, RadioButtonAniOff.CheckedChanged
         My.Settings.Animation = RadiobuttonAniOn.Checked
         My.Settings.Save()
     End Sub
