@@ -44,6 +44,7 @@ Public Class JobTests
                                                              End Sub}
                  My.Settings.Sound = True
                  My.Settings.Animation = True
+                 My.Forms.Options = Nothing
                  User.Run(Sub() ClickOn(My.Forms.BeziqueStartForm.EBOptions))
                  Assert.False(My.Settings.Sound)
                  Assert.False(My.Settings.Animation)
@@ -211,7 +212,7 @@ Public Class JobTests
                  Assert.EndsWith("you are losing.", User.Titles(1))
                  Assert.Equal(1, Followed)
                  Assert.Equal(8, Dealt)
-                 Assert.Equal(10, TotalScore(2))
+                 Assert.Equal(10 + If(Dealer = Players.Winston And Cards(UpCard).Rank = Ranks.Seven, 10, 0), TotalScore(2))
              End Sub)
     End Sub
 
@@ -232,7 +233,7 @@ Public Class JobTests
                  Assert.Equal({"Congratulations"}, User.Titles)
                  Assert.Equal(Won + 1, My.Settings.NumGamesWonP)
                  Assert.Equal(8, Dealt)
-                 Assert.Equal(0, TotalScore(1))
+                 Assert.Equal(If(Cards(UpCard).Rank = Ranks.Seven, 10, 0), TotalScore(1) + TotalScore(2))
              End Sub)
     End Sub
 
