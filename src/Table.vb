@@ -34,8 +34,7 @@ Public Class Table
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
-        ' Application.Exit raises FormClosing, so the confirmation prompt still appears.
-        Application.Exit()
+        ' Close raises FormClosing, which asks for confirmation once.
         Me.Close()
     End Sub
 

@@ -311,8 +311,7 @@ Public Class JobTests
                  OpenTable()
                  Dim User As New GameDriver With {.Question = "No"}
                  User.Run(Sub() My.Forms.Table.ExitToolStripMenuItem.PerformClick())
-                 Assert.NotEmpty(User.Questions)
-                 Assert.All(User.Questions, Sub(Q) Assert.Equal("Confirm closure", Q))
+                 Assert.Equal({"Confirm closure"}, User.Questions)
                  Assert.True(My.Forms.Table.Visible)
              End Sub)
     End Sub
