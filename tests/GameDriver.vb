@@ -68,7 +68,6 @@ Friend Class GameDriver
     ''' </summary>
     Public Shared Sub SetHands(Player As Short(), Winston As Short(), Optional Trump As Suits = Suits.Hearts)
         NameCards()
-        GetThePicCard()
         For I As Short = 1 To 64
             Cards(I) = New PlayingCard With {.Name = Cards(I).Name, .Rank = Cards(I).Rank, .Suit = Cards(I).Suit,
                                               .CardImage = Cards(I).CardImage, .Where = Position.CardPlayed}

@@ -98,6 +98,10 @@ Public Class JobTests
                  Assert.Equal(" " & Trumps.ToString.ToUpper, My.Forms.Table.ToolStripTrumps.Text)
                  Assert.Equal(If(Cards(UpCard).Rank = Ranks.Seven, 10, 0), TotalScore(Dealer))
                  Assert.Equal(48, NumStock)
+                 Assert.All(InHand(Position.inHandP), Sub(I)
+                                                          Assert.NotNull(Cards(I).CardImage)
+                                                          Assert.Same(Cards(I).CardImage, TheCards(I).Image)
+                                                      End Sub)
 
                  Dim Asking As New GameDriver With {.Question = "No"}
                  GameStarted = True
@@ -273,20 +277,30 @@ Public Class JobTests
     Public Sub StatisticsShowAndEraseOnlyOnYes()
         OnUi(Sub()
                  OpenTable()
+                 ' As on a first run: no saved settings, so each setting starts at its default.
+                 For Each Saved In IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", IO.SearchOption.AllDirectories)
+                     If Saved.Contains("BeziqueVIII.Tests") Then IO.File.Delete(Saved)
+                 Next
+                 My.Settings.Reload()
                  My.Settings.NumGamesWonP = 3
                  My.Settings.NumGamesWonW = 2
                  Dim Shown As String = Nothing
+                 Dim Buttons As Boolean = True
                  Dim User As New GameDriver With {.Answer = Function(Title)
                                                                 Shown = My.Forms.FrmMessageBox.RTBMessage.Text
+                                                                Buttons = My.Forms.FrmMessageBox.BtnTwo.Visible
                                                                 Return If(Title = "Really Erase Statistics", 1, 0)
                                                             End Function}
-                 User.Run(Sub() My.Forms.Table.ShowStatisticsToolStripMenuItem.PerformClick())
-                 Assert.Contains("won a total of 3 games against Winston with 2 games won", Shown)
                  User.Run(Sub() My.Forms.Table.EraseStatisticsToolStripMenuItem.PerformClick())
                  Assert.Equal({3, 2}, {My.Settings.NumGamesWonP, My.Settings.NumGamesWonW})
+                 User.Run(Sub() My.Forms.Table.ShowStatisticsToolStripMenuItem.PerformClick())
+                 Assert.Contains("won a total of 3 games against Winston with 2 games won", Shown)
+                 Assert.False(Buttons)
                  User.Answer = Function(Title) 0
                  User.Run(Sub() My.Forms.Table.EraseStatisticsToolStripMenuItem.PerformClick())
+                 My.Settings.Reload()
                  Assert.Equal({0, 0}, {My.Settings.NumGamesWonP, My.Settings.NumGamesWonW})
+                 Assert.Equal("Player", My.Settings.PName)
              End Sub)
     End Sub
 

@@ -23,6 +23,17 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub TheStockNeverGivesOutSlotZero()
+        OnUi(Sub()
+                 SetHands({}, {})
+                 Cards(5).Where = Position.InDeck
+                 For Draw = 1 To 20
+                     Assert.Equal(5, GetSingleCard())
+                 Next
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TrickScoresCountTensAndAces()
         OnUi(Sub()
                  SetHands({}, {})
