@@ -140,6 +140,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub ClickingTheStockWinstonsCardsOrTheUpCardGivesAMessageInstead()
+        OnUi(Sub()
+                 OpenTable()
+                 SetHands({17}, {1})
+                 Cards(3).Where = Position.InDeck
+                 UpCard = 33 : Cards(33).Where = Position.TheTrumpCard
+                 NumTricks = 1 : RoundOne = True : RoundTwo = False : PlayersTurn = True
+                 Dim Tries As New Queue(Of Short)({3, 1, 33})
+                 Dim User As New GameDriver With {.NextCard = AddressOf Tries.Dequeue, .StopWhen = Function() Tries.Count = 0}
+                 User.Run(Sub()
+                              Do : Application.DoEvents() : Loop While GameStarted
+                          End Sub)
+                 Assert.Equal({"Do not click here", "Do not click here", "No need click this card"}, User.Titles)
+                 Assert.Equal({Position.InDeck, Position.inHandW, Position.TheTrumpCard}, {Cards(3).Where, Cards(1).Where, Cards(33).Where})
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MeldDialogRefusesAMeldNotHeldAndScoresAMarriageInTrumps()
         OnUi(Sub()
                  OpenTable()
