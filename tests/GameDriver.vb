@@ -10,7 +10,7 @@ Friend Class GameDriver
     Public Answer As Func(Of String, Integer) = Function(Title) 0
     Public Meld As Action = Sub() ClickOn(My.Forms.MeldDeclarations.Button1)
     Public Question As String = "Yes"
-    Public NextCard As Func(Of Short) = AddressOf FirstCardInHand
+    Public NextCard As Func(Of Short) = Function() InHand(Position.inHandP)(0)
     Public StopWhen As Func(Of Boolean) = Function() False
     Public EachTick As Action = Sub()
                                 End Sub
@@ -64,9 +64,10 @@ Friend Class GameDriver
     End Sub
 
     ''' <summary>
-    ''' Takes every card out of play, then gives the player and Winston the cards named by index.
+    ''' Takes every card out of play, then gives the player and Winston the cards named by index,
+    ''' with hearts as trumps.
     ''' </summary>
-    Public Shared Sub SetHands(Player As Short(), Winston As Short(), Optional Trump As Suits = Suits.Hearts)
+    Public Shared Sub SetHands(Player As Short(), Winston As Short())
         NameCards()
         For I As Short = 1 To 64
             Cards(I) = New PlayingCard With {.Name = Cards(I).Name, .Rank = Cards(I).Rank, .Suit = Cards(I).Suit,
@@ -77,7 +78,7 @@ Friend Class GameDriver
         For Each Scores In {ScoreLastTrick, ScoreLastMeld, TotalTrickScores, TotalMeldScores, TotalScore}
             Array.Clear(Scores, 0, Scores.Length)
         Next
-        Trumps = Trump
+        Trumps = Suits.Hearts
         AlreadyMeldedSingleBZP = False
         AlreadyMeldedSingleBZW = False
         GameStarted = True
@@ -90,20 +91,6 @@ Friend Class GameDriver
     Public Shared Sub ClickOn(Target As Object)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
     End Sub
-
-    ''' <summary>
-    ''' The first card of the player's hand, of the led suit when Winston led in round two and the
-    ''' player holds it.
-    ''' </summary>
-    Public Shared Function FirstCardInHand() As Short
-        Dim Hand = InHand(Position.inHandP)
-        If RoundTwo And PlayingFirst = Players.Winston Then
-            For Each I In Hand
-                If Cards(I).Suit = Cards(StartCard).Suit Then Return I
-            Next
-        End If
-        Return Hand(0)
-    End Function
 
     ''' <summary>
     ''' Starts the job and answers for the user until it comes back. Each answer is posted to run
