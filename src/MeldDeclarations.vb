@@ -23,8 +23,9 @@ Public Class MeldDeclarations
     ''' Cancelling clears PlayerMelding without declaring anything.
     ''' </summary>
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        ' The suit frame is hidden so it does not stay over the meld list.
+        ' Both frames are reset so this instance goes back to the meld list when shown again.
         FramMarriage.Visible = False
+        FramDeclare.Visible = True
         PlayerMelding = False
         Me.Close()
     End Sub

@@ -173,6 +173,20 @@ Public Class JobTests
                  Assert.Equal(40, TotalMeldScores(1))
                  Assert.True(Cards(41).MarriageP And Cards(43).MarriageP)
                  Assert.False(PlayerMelding)
+
+                 ' Cancelled from the suit choice, the dialog still offers the melds when it opens again.
+                 Dim Offered As Boolean = False
+                 User.Meld = Sub()
+                                 ClickOn(My.Forms.MeldDeclarations.CmdMakeMarriage)
+                                 ClickOn(My.Forms.MeldDeclarations.Button1)
+                             End Sub
+                 User.Run(Sub() My.Forms.MeldDeclarations.ShowDialog())
+                 User.Meld = Sub()
+                                 Offered = My.Forms.MeldDeclarations.FramDeclare.Visible
+                                 ClickOn(My.Forms.MeldDeclarations.Button1)
+                             End Sub
+                 User.Run(Sub() My.Forms.MeldDeclarations.ShowDialog())
+                 Assert.True(Offered)
              End Sub)
     End Sub
 
