@@ -67,7 +67,7 @@ Module ModMeldingP
             Dim SwitchBack As Byte = 1 ' interesting way to arrange card when there are four melded
             If TheRank = Ranks.Jack Then
                 For I = 1 To 64
-                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Jack Then
+                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Jack And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).JacksP = True
@@ -80,7 +80,7 @@ Module ModMeldingP
             SwitchBack = 1
             If TheRank = Ranks.Queen Then
                 For I = 1 To 64
-                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Queen Then
+                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Queen And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).QueensP = True
@@ -91,7 +91,7 @@ Module ModMeldingP
             SwitchBack = 1
             If TheRank = Ranks.King Then
                 For I = 1 To 64
-                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.King Then
+                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.King And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).KingsP = True
@@ -102,7 +102,7 @@ Module ModMeldingP
             SwitchBack = 1
             If TheRank = Ranks.Ace Then
                 For I = 1 To 64
-                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Ace Then
+                    If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Ace And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).AcesP = True
@@ -208,7 +208,7 @@ Module ModMeldingP
 
             ' A marriage in trumps scores 40; in any other suit it scores 20.
             If TheSuit = Trumps Then
-                ScoreLastMeld(1) += 40
+                ScoreLastMeld(1) = 40
                 ShowScoresMelds(Players.Player)
                 UpdateStatus(My.Settings.PName & " melded Marriage for 40 points.", 1)
                 UpdateStatus("========", 1)
@@ -216,7 +216,7 @@ Module ModMeldingP
                 WhichSortP()
                 Return True
             Else
-                ScoreLastMeld(1) += 20
+                ScoreLastMeld(1) = 20
                 ShowScoresMelds(Players.Player)
                 UpdateStatus(My.Settings.PName & " melded Marriage for 20 points.", 1)
                 UpdateStatus("========", 1)

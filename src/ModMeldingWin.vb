@@ -162,7 +162,7 @@ Module ModMeldingWin
             Cards(Kloc).NoMarriage = True
             SortMarriageW()
             If TheSuit = Trumps Then
-                ScoreLastMeld(2) += 40
+                ScoreLastMeld(2) = 40
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston melded Marriage for 40 points.", 1)
                 UpdateStatus("========", 1)
@@ -170,7 +170,7 @@ Module ModMeldingWin
                 SortC()
                 Return True
             Else
-                ScoreLastMeld(2) += 20
+                ScoreLastMeld(2) = 20
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston melded Marriage for 20 points.", 1)
                 UpdateStatus("========", 1)
@@ -237,7 +237,7 @@ Module ModMeldingWin
 
     ''' <summary>
     ''' Needs four cards of TheValue in hand that are not flagged NoFours. It then marks four of
-    ''' that rank and scores them: Aces 100, Kings 80, Queens 60, Jacks 40.
+    ''' those cards and scores them: Aces 100, Kings 80, Queens 60, Jacks 40.
     ''' </summary>
     Public Function HasFourW(ByVal TheValue As Ranks) As Boolean
         HasFourW = False 'default - no fours
@@ -259,7 +259,7 @@ Module ModMeldingWin
         If TheValue = Ranks.Jack Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
-                    Cards(I).Rank = Ranks.Jack Then
+                    Cards(I).Rank = Ranks.Jack And Cards(I).NoFours = False Then
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).JacksW = True
@@ -273,7 +273,7 @@ Module ModMeldingWin
         If TheValue = Ranks.Queen Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
-                    Cards(I).Rank = Ranks.Queen Then
+                    Cards(I).Rank = Ranks.Queen And Cards(I).NoFours = False Then
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).QueensW = True
@@ -287,7 +287,7 @@ Module ModMeldingWin
         If TheValue = Ranks.King Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
-                    Cards(I).Rank = Ranks.King Then
+                    Cards(I).Rank = Ranks.King And Cards(I).NoFours = False Then
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).KingsW = True
@@ -301,7 +301,7 @@ Module ModMeldingWin
         If TheValue = Ranks.Ace Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
-                    Cards(I).Rank = Ranks.Ace Then
+                    Cards(I).Rank = Ranks.Ace And Cards(I).NoFours = False Then
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).AcesW = True

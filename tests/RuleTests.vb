@@ -142,6 +142,24 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub ASecondFourOfAKindNeedsFourFreshCardsAndALaterMarriageScoresOnlyItself()
+        OnUi(Sub()
+                 OpenTable()
+                 SetHands({7, 8, 23, 24, 39, 40, 55, 56, 25, 27}, {15, 16, 31, 32, 47, 48, 63, 64, 9, 11})
+                 Assert.True(HasFourP(Ranks.Jack))
+                 Assert.True(HasFourP(Ranks.Jack))
+                 Assert.False(HasFourP(Ranks.Jack))
+                 Assert.True(MakeMarriageP(Suits.Clubs))
+                 Assert.Equal(100, TotalMeldScores(1))
+                 Assert.True(HasFourW(Ranks.Ace))
+                 Assert.True(HasFourW(Ranks.Ace))
+                 Assert.False(HasFourW(Ranks.Ace))
+                 Assert.True(MakeMarriageW(Suits.Diamonds))
+                 Assert.Equal(220, TotalMeldScores(2))
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RunInTrumpsScoresTwoHundredAndFiftyOnce()
         OnUi(Sub()
                  OpenTable()
