@@ -180,7 +180,7 @@ Public Class Table
                 PlayCardP(StartCard)
 
                 WhichSortP()
-            Else
+            ElseIf Cards(clickIndex).Where = Position.inHandP Then
                 ' If the player holds the led suit, an off-suit card is refused here.
                 If HasSuitLed(Players.Player) = True Then
 

@@ -231,7 +231,7 @@ Public Class JobTests
                  OpenTable()
                  SetHands({1, 17}, {15})
                  NumTricks = 31 : RoundOne = False : RoundTwo = True : PlayingFirst = Players.Winston : PlayersTurn = False
-                 Dim Tries As New Queue(Of Short)({17, 1})
+                 Dim Tries As New Queue(Of Short)({15, 17, 1})
                  Dim Followed As Short = 0
                  Dim Dealt As Integer = 0
                  Dim User As New GameDriver With {.NextCard = AddressOf Tries.Dequeue,
