@@ -314,7 +314,7 @@ Module ModDealing
             ' Per-hand scores are cleared every hand. Index 1 is the player and index 2 is
             ' Winston, as in the labels.
             ScoreLastMeld(1) = 0
-            .LblLastTrickP.Text = "0"
+            .LblLastMeldP.Text = "0"
             ScoreLastTrick(1) = 0
             .LblLastTrickP.Text = "0"
             TotalTrickScores(1) = 0
@@ -477,10 +477,10 @@ Module ModDealing
                 Table.ToolStripTrumps.Image = My.Resources.spade
         End Select
         PlaceStock()
-        WhichSortP()
-        ' The layout just drawn follows whatever caption was left from the previous hand. The
-        ' caption is then forced to "Sort Suits" regardless.
+        ' The caption is reset to "Sort Suits" first, so every new hand is laid out by rank and
+        ' the button offers the suit layout.
         Table.CmdSort.Text = "Sort Suits"
+        WhichSortP()
         SortC()
         ' 64 cards minus the 16 dealt leaves 48. This count includes the turned-up trump, which
         ' PlaceStock skipped because its Where is TheTrumpCard.

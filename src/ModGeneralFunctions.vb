@@ -7,7 +7,7 @@ Module ModGeneralFunctions
         Dim Found As Object = False
         Do While Not Found
             Randomize()
-            GetSingleCard = CInt(Rnd() * 64)
+            GetSingleCard = CInt(Int(Rnd() * 64) + 1)
             If Cards(GetSingleCard).Where = Position.InDeck Then Return GetSingleCard
         Loop
     End Function

@@ -118,29 +118,29 @@ Module ModMeldingP
                 Case Ranks.Ace
                     ScoreLastMeld(1) = 100
                     ShowScoresMelds(Players.Player)
-                    Table.ToolStripGenInfo.Text = My.Settings.PName & " receives 100 for 4 Aces."
-                    Table.ToolStripGenInfo.Text = "========"
+                    UpdateStatus(My.Settings.PName & " receives 100 for 4 Aces.", 1)
+                    UpdateStatus("========", 1)
                     WhichSortP()
                     Return True
                 Case Ranks.King
                     ScoreLastMeld(1) = 80
                     ShowScoresMelds(Players.Player)
-                    Table.ToolStripGenInfo.Text = My.Settings.PName & " receives 80 for 4 Kings."
-                    Table.ToolStripGenInfo.Text = "========"
+                    UpdateStatus(My.Settings.PName & " receives 80 for 4 Kings.", 1)
+                    UpdateStatus("========", 1)
                     WhichSortP()
                     Return True
                 Case Ranks.Queen
                     ScoreLastMeld(1) = 60
                     ShowScoresMelds(Players.Player)
-                    Table.ToolStripGenInfo.Text = My.Settings.PName & " receives 60 for 4 Queens."
-                    Table.ToolStripGenInfo.Text = "========"
+                    UpdateStatus(My.Settings.PName & " receives 60 for 4 Queens.", 1)
+                    UpdateStatus("========", 1)
                     WhichSortP()
                     Return True
                 Case Ranks.Jack
                     ScoreLastMeld(1) = 40
                     ShowScoresMelds(Players.Player)
-                    Table.ToolStripGenInfo.Text = My.Settings.PName & " receives 40 for 4 Jacks."
-                    Table.ToolStripGenInfo.Text = "========"
+                    UpdateStatus(My.Settings.PName & " receives 40 for 4 Jacks.", 1)
+                    UpdateStatus("========", 1)
                     WhichSortP()
                     Return True
                 Case Else

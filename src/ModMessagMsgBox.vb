@@ -27,5 +27,6 @@ Module ModMessagMsgBox
         'show code modified because message box is actually _
         'a dialog box presented in a form
         FrmMessageBox.ShowDialog() 'FrmMessageBox shows as an message box
+        Return Message
     End Function
 End Module

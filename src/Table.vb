@@ -11,6 +11,7 @@ Public Class Table
         fadebrush = New LinearGradientBrush(New _
                     Point(0, 0), New Point(Me.Width, 23), Color.LimeGreen, Color.DarkGreen)
         g.FillRectangle(fadebrush, Me.ClientRectangle)
+        fadebrush.Dispose()
     End Sub
 
 
