@@ -34,7 +34,7 @@ Partial Class BeziqueStartForm
         Me.PicQS = New System.Windows.Forms.PictureBox()
         Me.PicQS2 = New System.Windows.Forms.PictureBox()
         Me.PicJD2 = New System.Windows.Forms.PictureBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.EBHelp = New System.Windows.Forms.Button()
         CType(Me.JD, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PicQS, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PicQS2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -160,15 +160,15 @@ Partial Class BeziqueStartForm
         Me.PicJD2.TabIndex = 16
         Me.PicJD2.TabStop = False
         '
-        'Button1
+        'EBHelp
         '
-        Me.Button1.BackColor = System.Drawing.Color.Maroon
-        Me.Button1.Image = My.Resources.BtnHelp
-        Me.Button1.Location = New System.Drawing.Point(298, 76)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(92, 39)
-        Me.Button1.TabIndex = 20
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.EBHelp.BackColor = System.Drawing.Color.Maroon
+        Me.EBHelp.Image = My.Resources.BtnHelp
+        Me.EBHelp.Location = New System.Drawing.Point(298, 76)
+        Me.EBHelp.Name = "EBHelp"
+        Me.EBHelp.Size = New System.Drawing.Size(92, 39)
+        Me.EBHelp.TabIndex = 20
+        Me.EBHelp.UseVisualStyleBackColor = False
         '
         'BeziqueStartForm
         '
@@ -179,7 +179,7 @@ Partial Class BeziqueStartForm
         Me.CancelButton = Me.EBExit
         Me.ClientSize = New System.Drawing.Size(724, 622)
         Me.ControlBox = False
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.EBHelp)
         Me.Controls.Add(Me.EBExit)
         Me.Controls.Add(Me.EBOptions)
         Me.Controls.Add(Me.NewGame)
@@ -210,6 +210,6 @@ Partial Class BeziqueStartForm
     Friend WithEvents NewGame As System.Windows.Forms.Button
     Friend WithEvents EBOptions As System.Windows.Forms.Button
     Friend WithEvents EBExit As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents EBHelp As System.Windows.Forms.Button
 
 End Class

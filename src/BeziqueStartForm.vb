@@ -6,7 +6,7 @@ Public Class BeziqueStartForm
 
     End Sub
 
-    Private Sub EBNewGame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewGame.Click
+    Private Sub NewGame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewGame.Click
         Using New Table()
             ' ShowDialog blocks until the table closes; the start screen stays hidden afterwards.
             Me.Hide()
@@ -39,7 +39,7 @@ Public Class BeziqueStartForm
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub EBHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EBHelp.Click
         ' Modeless, so help stays open beside the start screen.
         Help1.Show()
     End Sub
