@@ -38,7 +38,7 @@ Partial Class MeldDeclarations
         Me.CmdHearts = New System.Windows.Forms.Label()
         Me.CmdClubs = New System.Windows.Forms.Label()
         Me.CmdDiamonds = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.CmdCancel = New System.Windows.Forms.Button()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.FramDeclare.SuspendLayout()
         Me.FramMarriage.SuspendLayout()
@@ -281,17 +281,17 @@ Partial Class MeldDeclarations
         Me.CmdDiamonds.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.ToolTip1.SetToolTip(Me.CmdDiamonds, "Click here to make a marriage in Diamonds")
         '
-        'Button1
+        'CmdCancel
         '
-        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.Button1.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(98, 233)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(185, 22)
-        Me.Button1.TabIndex = 33
-        Me.Button1.Text = "Ca&ncel and Take Card"
-        Me.ToolTip1.SetToolTip(Me.Button1, "Click here to cancel Melding and just take a card")
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.CmdCancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.CmdCancel.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdCancel.Location = New System.Drawing.Point(98, 233)
+        Me.CmdCancel.Name = "CmdCancel"
+        Me.CmdCancel.Size = New System.Drawing.Size(185, 22)
+        Me.CmdCancel.TabIndex = 33
+        Me.CmdCancel.Text = "Ca&ncel and Take Card"
+        Me.ToolTip1.SetToolTip(Me.CmdCancel, "Click here to cancel Melding and just take a card")
+        Me.CmdCancel.UseVisualStyleBackColor = False
         '
         'ToolTip1
         '
@@ -304,7 +304,7 @@ Partial Class MeldDeclarations
         Me.BackColor = System.Drawing.Color.Goldenrod
         Me.ClientSize = New System.Drawing.Size(390, 267)
         Me.ControlBox = False
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.CmdCancel)
         Me.Controls.Add(Me.FramMarriage)
         Me.Controls.Add(Me.FramDeclare)
         Me.Name = "MeldDeclarations"
@@ -331,6 +331,6 @@ Partial Class MeldDeclarations
     Friend WithEvents CmdHearts As System.Windows.Forms.Label
     Friend WithEvents CmdClubs As System.Windows.Forms.Label
     Friend WithEvents CmdDiamonds As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CmdCancel As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

@@ -22,7 +22,7 @@ Public Class MeldDeclarations
     ''' <summary>
     ''' Cancelling clears PlayerMelding without declaring anything.
     ''' </summary>
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub CmdCancel_Click(sender As System.Object, e As System.EventArgs) Handles CmdCancel.Click
         ' Both frames are reset so this instance goes back to the meld list when shown again.
         FramMarriage.Visible = False
         FramDeclare.Visible = True

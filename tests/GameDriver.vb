@@ -8,7 +8,7 @@ Imports System.Runtime.ExceptionServices
 ''' </summary>
 Friend Class GameDriver
     Public Answer As Func(Of String, Integer) = Function(Title) 0
-    Public Meld As Action = Sub() ClickOn(My.Forms.MeldDeclarations.Button1)
+    Public Meld As Action = Sub() ClickOn(My.Forms.MeldDeclarations.CmdCancel)
     Public Question As String = "Yes"
     Public NextCard As Func(Of Short) = Function() InHand(Position.inHandP)(0)
     Public StopWhen As Func(Of Boolean) = Function() False

@@ -178,12 +178,12 @@ Public Class JobTests
                  Dim Offered As Boolean = False
                  User.Meld = Sub()
                                  ClickOn(My.Forms.MeldDeclarations.CmdMakeMarriage)
-                                 ClickOn(My.Forms.MeldDeclarations.Button1)
+                                 ClickOn(My.Forms.MeldDeclarations.CmdCancel)
                              End Sub
                  User.Run(Sub() My.Forms.MeldDeclarations.ShowDialog())
                  User.Meld = Sub()
                                  Offered = My.Forms.MeldDeclarations.FramDeclare.Visible
-                                 ClickOn(My.Forms.MeldDeclarations.Button1)
+                                 ClickOn(My.Forms.MeldDeclarations.CmdCancel)
                              End Sub
                  User.Run(Sub() My.Forms.MeldDeclarations.ShowDialog())
                  Assert.True(Offered)
