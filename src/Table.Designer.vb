@@ -53,7 +53,7 @@ Partial Class Table
     Me.PlayF2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
     Me.NewGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
     Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-    Me.HelpF1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+    Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
     Me.GameStatisticsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
     Me.ShowStatisticsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
     Me.EraseStatisticsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -434,7 +434,7 @@ Partial Class Table
     'MenuStrip1
     '
     Me.MenuStrip1.BackColor = System.Drawing.Color.Gold
-    Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayF2ToolStripMenuItem, Me.HelpF1ToolStripMenuItem, Me.GameStatisticsToolStripMenuItem, Me.ViewCardsPlayedToolStripMenuItem, Me.AboutToolStripMenuItem})
+    Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlayF2ToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.GameStatisticsToolStripMenuItem, Me.ViewCardsPlayedToolStripMenuItem, Me.AboutToolStripMenuItem})
     Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
     Me.MenuStrip1.Name = "MenuStrip1"
     Me.MenuStrip1.Size = New System.Drawing.Size(784, 24)
@@ -461,11 +461,11 @@ Partial Class Table
     Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(151, 22)
     Me.ExitToolStripMenuItem.Text = "Exit"
     '
-    'HelpF1ToolStripMenuItem
+    'OptionsToolStripMenuItem
     '
-    Me.HelpF1ToolStripMenuItem.Name = "HelpF1ToolStripMenuItem"
-    Me.HelpF1ToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
-    Me.HelpF1ToolStripMenuItem.Text = "Options"
+    Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
+    Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
+    Me.OptionsToolStripMenuItem.Text = "Options"
     '
     'GameStatisticsToolStripMenuItem
     '
@@ -690,7 +690,7 @@ End Sub
     Friend WithEvents PlayF2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewGameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpF1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GameStatisticsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewCardsPlayedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

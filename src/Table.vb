@@ -269,7 +269,7 @@ Public Class Table
         EventsList.ShowDialog()
     End Sub
 
-    Private Sub HelpF1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpF1ToolStripMenuItem.Click
+    Private Sub OptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OptionsToolStripMenuItem.Click
 
         Options.ShowDialog()
     End Sub
