@@ -2,48 +2,46 @@ Imports System.Math
 Module ModMeldingP
 #Region "Four of a kind"
     Public Sub SortFoursP() 'after melding - sort the humans cards
-        Dim Left As Int16 = 412
-        Dim Top As Int16 = 121
+        Dim Top As Int16 = 412
+        Dim Left As Int16 = 121
         Dim J As Int16
-        ' Top is not reset between the four loops, so jacks, queens, kings and aces follow one
+        ' Left is not reset between the four loops, so jacks, queens, kings and aces follow one
         ' another in a single row in that order.
         For J = 1 To 64
             If Cards(J).Where = Position.inHandP AndAlso Cards(J).JacksP Then
-                ' New Point takes X first, so the variable Top is the horizontal position here and
-                ' grows by 30 per card, while Left holds the fixed vertical position 412. Example:
-                ' four jacks land at X 121, 151, 181 and 211, and the next group starts at 241.
-                TheCards(J).Location = New Point(Top, Left)
+                ' Four jacks land at X 121, 151, 181 and 211, and the next group starts at 241.
+                TheCards(J).Location = New Point(Left, Top)
                 TheCards(J).Image = Cards(J).CardImage
                 TheCards(J).Visible = True
                 TheCards(J).BringToFront()
-                Top += 30
+                Left += 30
             End If
         Next
         For J = 1 To 64
             If Cards(J).Where = Position.inHandP AndAlso Cards(J).QueensP Then
-                TheCards(J).Location = New Point(Top, Left)
+                TheCards(J).Location = New Point(Left, Top)
                 TheCards(J).Image = Cards(J).CardImage
                 TheCards(J).Visible = True
                 TheCards(J).BringToFront()
-                Top += 30
+                Left += 30
             End If
         Next
         For J = 1 To 64
             If Cards(J).Where = Position.inHandP AndAlso Cards(J).KingsP Then
-                TheCards(J).Location = New Point(Top, Left)
+                TheCards(J).Location = New Point(Left, Top)
                 TheCards(J).Image = Cards(J).CardImage
                 TheCards(J).Visible = True
                 TheCards(J).BringToFront()
-                Top += 30
+                Left += 30
             End If
         Next
         For J = 1 To 64
             If Cards(J).Where = Position.inHandP AndAlso Cards(J).AcesP Then
-                TheCards(J).Location = New Point(Top, Left)
+                TheCards(J).Location = New Point(Left, Top)
                 TheCards(J).Image = Cards(J).CardImage
                 TheCards(J).Visible = True
                 TheCards(J).BringToFront()
-                Top += 30
+                Left += 30
             End If
         Next
         PlayCardDown()

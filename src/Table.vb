@@ -105,9 +105,9 @@ Public Class Table
 
     End Sub
     Sub SortPlacePack()
-        Dim y As Short
-        Dim x As Short = 350
-        y = 400
+        Dim x As Short
+        Dim y As Short = 350
+        x = 400
 
         For iC = 1 To 64
             Card = New PictureBox
@@ -118,15 +118,14 @@ Public Class Table
 
 
             With Card
-                .Location = New Point(y, x)
+                .Location = New Point(x, y)
             End With
 
 
-            ' CShort rounds, so 400 - 0.75 = 399.25 becomes 399. Both y and x drop by one pixel
-            ' per card. The stack runs from (400, 350) for card 1 to (337, 287) for card 64. Note
-            ' that y is passed as the horizontal coordinate.
-            y = CShort(y - 0.75)
+            ' A Short rounds, so 400 - 0.75 = 399.25 becomes 399. Both x and y drop by one pixel
+            ' per card. The stack runs from (400, 350) for card 1 to (337, 287) for card 64.
             x -= 0.75
+            y -= 0.75
 
             Card.Image = CardBack
 
