@@ -311,19 +311,20 @@ Module ModMeldingP
         ' Only one single bezique is scored while AlreadyMeldedSingleBZP is set. It is set below
         ' once the meld is made.
         If AlreadyMeldedSingleBZP Then Exit Function
-        Dim ChosenQ As Int16 = 0
         Dim ChosenJ As Int16 = 0
-        ' Indexes 7 and 8 fill the queen slot and 57 and 58 fill the jack slot. When both of a
-        ' pair qualify, the higher index wins because its test runs second.
-        If Cards(7).Where = Position.inHandP And Cards(7).SingleBZP = False Then ChosenQ = 7
-        If Cards(8).Where = Position.inHandP And Cards(8).SingleBZP = False Then ChosenQ = 8
-        If Cards(57).Where = Position.inHandP And Cards(57).SingleBZP = False Then ChosenJ = 57
-        If Cards(58).Where = Position.inHandP And Cards(58).SingleBZP = False Then ChosenJ = 58
-        If ChosenQ > 0 And ChosenJ > 0 Then
-            Cards(ChosenQ).Melded = True
+        Dim ChosenQ As Int16 = 0
+        ' Indexes 7 and 8 (jacks of diamonds) fill the jack slot and 57 and 58 (queens of spades)
+        ' the queen slot. When both of a pair qualify, the higher index wins because its test runs
+        ' second.
+        If Cards(7).Where = Position.inHandP And Cards(7).SingleBZP = False Then ChosenJ = 7
+        If Cards(8).Where = Position.inHandP And Cards(8).SingleBZP = False Then ChosenJ = 8
+        If Cards(57).Where = Position.inHandP And Cards(57).SingleBZP = False Then ChosenQ = 57
+        If Cards(58).Where = Position.inHandP And Cards(58).SingleBZP = False Then ChosenQ = 58
+        If ChosenJ > 0 And ChosenQ > 0 Then
             Cards(ChosenJ).Melded = True
-            Cards(ChosenQ).SingleBZP = True
+            Cards(ChosenQ).Melded = True
             Cards(ChosenJ).SingleBZP = True
+            Cards(ChosenQ).SingleBZP = True
             AlreadyMeldedSingleBZP = True
             SortBeziqueP()
             ScoreLastMeld(1) = 40
@@ -335,29 +336,29 @@ Module ModMeldingP
         End If
     End Function
     Public Function MakeDoubleBZP() As Boolean
-        Dim Q1, Q2, J1, J2 As Int16 : MakeDoubleBZP = False
-        Q1 = 0 : Q2 = 0 : J1 = 0 : J2 = 0
-        If Cards(7).Where = Position.inHandP Then Q1 = 7
-        If Cards(8).Where = Position.inHandP Then Q2 = 8
-        If Cards(57).Where = Position.inHandP Then J1 = 57
-        If Cards(58).Where = Position.inHandP Then J2 = 58
+        Dim J1, J2, Q1, Q2 As Int16 : MakeDoubleBZP = False
+        J1 = 0 : J2 = 0 : Q1 = 0 : Q2 = 0
+        If Cards(7).Where = Position.inHandP Then J1 = 7
+        If Cards(8).Where = Position.inHandP Then J2 = 8
+        If Cards(57).Where = Position.inHandP Then Q1 = 57
+        If Cards(58).Where = Position.inHandP Then Q2 = 58
         ' All four of indexes 7, 8, 57 and 58 must be in hand, and none may already be in a double
         ' bezique. Cards flagged SingleBZP still qualify.
-        If Q1 > 0 And Q2 > 0 And J1 > 0 And J2 > 0 Then
-            If Cards(J1).DoubleBZP = False And Cards(J2).DoubleBZP = False Then
-                If Cards(Q1).DoubleBZP = False And Cards(Q2).DoubleBZP = False Then
-                    Cards(Q1).DoubleBZP = True
-                    Cards(Q2).DoubleBZP = True
-                    Cards(J2).DoubleBZP = True
+        If J1 > 0 And J2 > 0 And Q1 > 0 And Q2 > 0 Then
+            If Cards(Q1).DoubleBZP = False And Cards(Q2).DoubleBZP = False Then
+                If Cards(J1).DoubleBZP = False And Cards(J2).DoubleBZP = False Then
                     Cards(J1).DoubleBZP = True
-                    Cards(Q1).Melded = True
-                    Cards(Q2).Melded = True
-                    Cards(J2).Melded = True
+                    Cards(J2).DoubleBZP = True
+                    Cards(Q2).DoubleBZP = True
+                    Cards(Q1).DoubleBZP = True
                     Cards(J1).Melded = True
-                    Cards(Q1).NoPin = True
-                    Cards(Q2).NoPin = True
-                    Cards(J2).NoPin = True
+                    Cards(J2).Melded = True
+                    Cards(Q2).Melded = True
+                    Cards(Q1).Melded = True
                     Cards(J1).NoPin = True
+                    Cards(J2).NoPin = True
+                    Cards(Q2).NoPin = True
+                    Cards(Q1).NoPin = True
                     SortBeziqueP()
                     WhichSortP()
                     ScoreLastMeld(1) = 500

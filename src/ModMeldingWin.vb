@@ -20,7 +20,7 @@ Module ModMeldingWin
         If HasFourW(Ranks.Jack) Then Exit Sub
         If MakeRunW() Then Exit Sub
         If MakeSingleBZW() Then Exit Sub
-        If MakeDoublePinW() Then Exit Sub
+        If MakeDoubleBZW() Then Exit Sub
 
     End Sub
 
@@ -477,7 +477,7 @@ Module ModMeldingWin
 
 #End Region
 
-#Region "Besiques"
+#Region "Beziques"
 
     ''' <summary>
     ''' Lays out every card in hand flagged for a single or a double bezique, from (535, 27) and 30
@@ -503,32 +503,32 @@ Module ModMeldingWin
     End Sub
 
     ''' <summary>
-    ''' Slots 7 and 8 fill SingleQD, and slots 57 and 58 fill SingleJD. When both slots of a pair
+    ''' Slots 7 and 8 fill SingleJD, and slots 57 and 58 fill SingleQS. When both slots of a pair
     ''' are eligible, the higher slot wins. Scores 40, and nothing further happens once
     ''' AlreadyMeldedSingleBZW is True.
     ''' </summary>
     Public Function MakeSingleBZW() As Boolean
         MakeSingleBZW = False
         If AlreadyMeldedSingleBZW = True Then Return False
-        Dim SingleQD As Short = 0
         Dim SingleJD As Short = 0
+        Dim SingleQS As Short = 0
         If Cards(7).Where = Position.inHandW And Cards(7).SingleBZW = False Then
-            SingleQD = 7
+            SingleJD = 7
         End If
         If Cards(8).Where = Position.inHandW And Cards(8).SingleBZW = False Then
-            SingleQD = 8
+            SingleJD = 8
         End If
         If Cards(57).Where = Position.inHandW And Cards(57).SingleBZW = False Then
-            SingleJD = 57
+            SingleQS = 57
         End If
         If Cards(58).Where = Position.inHandW And Cards(58).SingleBZW = False Then
-            SingleJD = 58
+            SingleQS = 58
         End If
-        If SingleQD > 0 And SingleJD > 0 Then
-            Cards(SingleQD).Melded = True
+        If SingleJD > 0 And SingleQS > 0 Then
             Cards(SingleJD).Melded = True
-            Cards(SingleQD).SingleBZW = True
+            Cards(SingleQS).Melded = True
             Cards(SingleJD).SingleBZW = True
+            Cards(SingleQS).SingleBZW = True
             AlreadyMeldedSingleBZW = True
             SortBeziqueW()
             ScoreLastMeld(2) = 40
@@ -546,31 +546,31 @@ Module ModMeldingWin
     ''' scores 500. A single bezique does not block it, so those cards can be used again here.
     ''' Returns False otherwise.
     ''' </summary>
-    Public Function MakeDoublePinW() As Boolean
-        MakeDoublePinW = False
-        Dim QD1 As Short = 0
-        Dim QD2 As Short = 0
+    Public Function MakeDoubleBZW() As Boolean
+        MakeDoubleBZW = False
         Dim JD1 As Short = 0
         Dim JD2 As Short = 0
-        If Cards(7).Where = Position.inHandW Then QD1 = 7
-        If Cards(8).Where = Position.inHandW Then QD2 = 8
-        If Cards(57).Where = Position.inHandW Then JD1 = 57
-        If Cards(58).Where = Position.inHandW Then JD2 = 58
-        If QD1 > 0 And QD2 > 0 And JD1 > 0 And JD2 > 0 Then
-            If Cards(JD1).DoubleBZW = False And Cards(JD2).DoubleBZW = False _
-            And Cards(QD1).DoubleBZW = False And Cards(QD2).DoubleBZW = False Then
-                Cards(QD1).DoubleBZW = True
-                Cards(QD2).DoubleBZW = True
-                Cards(JD2).DoubleBZW = True
+        Dim QS1 As Short = 0
+        Dim QS2 As Short = 0
+        If Cards(7).Where = Position.inHandW Then JD1 = 7
+        If Cards(8).Where = Position.inHandW Then JD2 = 8
+        If Cards(57).Where = Position.inHandW Then QS1 = 57
+        If Cards(58).Where = Position.inHandW Then QS2 = 58
+        If JD1 > 0 And JD2 > 0 And QS1 > 0 And QS2 > 0 Then
+            If Cards(QS1).DoubleBZW = False And Cards(QS2).DoubleBZW = False _
+            And Cards(JD1).DoubleBZW = False And Cards(JD2).DoubleBZW = False Then
                 Cards(JD1).DoubleBZW = True
-                Cards(QD1).Melded = True
-                Cards(QD2).Melded = True
-                Cards(JD2).Melded = True
+                Cards(JD2).DoubleBZW = True
+                Cards(QS2).DoubleBZW = True
+                Cards(QS1).DoubleBZW = True
                 Cards(JD1).Melded = True
-                Cards(QD1).NoPin = True
-                Cards(QD2).NoPin = True
-                Cards(JD2).NoPin = True
+                Cards(JD2).Melded = True
+                Cards(QS2).Melded = True
+                Cards(QS1).Melded = True
                 Cards(JD1).NoPin = True
+                Cards(JD2).NoPin = True
+                Cards(QS2).NoPin = True
+                Cards(QS1).NoPin = True
                 SortBeziqueW()
                 SortC()
                 ScoreLastMeld(2) = 500
