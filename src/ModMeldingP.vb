@@ -62,49 +62,49 @@ Module ModMeldingP
         If Count < 4 Then
             Return False
         Else
-            Dim SwitchBack As Byte = 1 ' interesting way to arrange card when there are four melded
+            Dim MeldCntr As Byte = 1 ' interesting way to arrange card when there are four melded
             If TheRank = Ranks.Jack Then
                 For I = 1 To 64
                     If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Jack And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).JacksP = True
-                        ' SwitchBack stops the loop after the fourth card, so a hand holding five
+                        ' MeldCntr stops the loop after the fourth card, so a hand holding five
                         ' or more of this rank still has only four cards flagged as the meld.
-                        If SwitchBack = 4 Then Exit For Else SwitchBack += 1
+                        If MeldCntr = 4 Then Exit For Else MeldCntr += 1
                     End If
                 Next I
             End If
-            SwitchBack = 1
+            MeldCntr = 1
             If TheRank = Ranks.Queen Then
                 For I = 1 To 64
                     If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Queen And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).QueensP = True
-                        If SwitchBack = 4 Then Exit For Else SwitchBack += 1
+                        If MeldCntr = 4 Then Exit For Else MeldCntr += 1
                     End If
                 Next I
             End If
-            SwitchBack = 1
+            MeldCntr = 1
             If TheRank = Ranks.King Then
                 For I = 1 To 64
                     If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.King And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).KingsP = True
-                        If SwitchBack = 4 Then Exit For Else SwitchBack += 1
+                        If MeldCntr = 4 Then Exit For Else MeldCntr += 1
                     End If
                 Next I
             End If
-            SwitchBack = 1
+            MeldCntr = 1
             If TheRank = Ranks.Ace Then
                 For I = 1 To 64
                     If Cards(I).Where = Position.inHandP And Cards(I).Rank = Ranks.Ace And Cards(I).NoFours = False Then
                         Cards(I).Melded = True
                         Cards(I).NoFours = True
                         Cards(I).AcesP = True
-                        If SwitchBack = 4 Then Exit For Else SwitchBack += 1
+                        If MeldCntr = 4 Then Exit For Else MeldCntr += 1
                     End If
                 Next I
             End If

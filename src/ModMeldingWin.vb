@@ -242,7 +242,7 @@ Module ModMeldingWin
     Public Function HasFourW(ByVal TheValue As Ranks) As Boolean
         HasFourW = False 'default - no fours
         Dim CardCounter As Byte = 0
-        Dim MeldCntr1 As Byte
+        Dim MeldCntr As Byte
         DelayMS = My.Settings.Speed + 250
         For I As Short = 1 To 64
             If Cards(I).Where = Position.inHandW AndAlso _
@@ -255,7 +255,7 @@ Module ModMeldingWin
         Next
         If CardCounter < 4 Then Return False 'no 4 of a kind
         'there is a 4 of a kind. make some cards temp. ineligible
-        MeldCntr1 = 1
+        MeldCntr = 1
         If TheValue = Ranks.Jack Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
@@ -263,13 +263,13 @@ Module ModMeldingWin
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).JacksW = True
-                    If MeldCntr1 = 4 Then Exit For
-                    MeldCntr1 += 1
+                    If MeldCntr = 4 Then Exit For
+                    MeldCntr += 1
                 End If
             Next
         End If
 
-        MeldCntr1 = 1
+        MeldCntr = 1
         If TheValue = Ranks.Queen Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
@@ -277,13 +277,13 @@ Module ModMeldingWin
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).QueensW = True
-                    If MeldCntr1 = 4 Then Exit For
-                    MeldCntr1 += 1
+                    If MeldCntr = 4 Then Exit For
+                    MeldCntr += 1
                 End If
             Next
         End If
 
-        MeldCntr1 = 1
+        MeldCntr = 1
         If TheValue = Ranks.King Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
@@ -291,13 +291,13 @@ Module ModMeldingWin
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).KingsW = True
-                    If MeldCntr1 = 4 Then Exit For
-                    MeldCntr1 += 1
+                    If MeldCntr = 4 Then Exit For
+                    MeldCntr += 1
                 End If
             Next
         End If
 
-        MeldCntr1 = 1
+        MeldCntr = 1
         If TheValue = Ranks.Ace Then
             For I As Short = 1 To 64
                 If Cards(I).Where = Position.inHandW And _
@@ -305,8 +305,8 @@ Module ModMeldingWin
                     Cards(I).Melded = True
                     Cards(I).NoFours = True
                     Cards(I).AcesW = True
-                    If MeldCntr1 = 4 Then Exit For
-                    MeldCntr1 += 1
+                    If MeldCntr = 4 Then Exit For
+                    MeldCntr += 1
                 End If
             Next
         End If
@@ -424,46 +424,45 @@ Module ModMeldingWin
     ''' </summary>
     Function MakeRunW() As Boolean
         MakeRunW = False
-        Dim TkernLoc As Short = 0
-        Dim QkernLoc As Short = 0
-        Dim AkernLoc As Short = 0
-        Dim KkernLoc As Short = 0
-        Dim JkernLoc As Short = 0
+        Dim Jloc As Short = 0
+        Dim Qloc As Short = 0
+        Dim Aloc As Short = 0
+        Dim Kloc As Short = 0
+        Dim Tloc As Short = 0
         For I As Short = 1 To 64
             If Cards(I).Where = Position.inHandW And Cards(I).RunW = False And _
             Cards(I).NoRuns = False And Cards(I).Suit = Trumps Then
-                ' TkernLoc holds the Jack and JkernLoc holds the Ten.
                 If Cards(I).Rank = Ranks.Jack Then
-                    TkernLoc = I
+                    Jloc = I
                 ElseIf Cards(I).Rank = Ranks.Queen Then
-                    QkernLoc = I
+                    Qloc = I
                 ElseIf Cards(I).Rank = Ranks.King Then
-                    KkernLoc = I
+                    Kloc = I
                 ElseIf Cards(I).Rank = Ranks.Ten Then
-                    JkernLoc = I
+                    Tloc = I
                 ElseIf Cards(I).Rank = Ranks.Ace Then
-                    AkernLoc = I
+                    Aloc = I
                 End If
             End If
         Next
-        If TkernLoc = 0 Or QkernLoc = 0 Or KkernLoc = 0 Or JkernLoc = 0 _
-        Or AkernLoc = 0 Then Return False
-        If AkernLoc > 0 And JkernLoc > 0 And QkernLoc > 0 And KkernLoc > 0 And TkernLoc > 0 Then
-            Cards(TkernLoc).Melded = True
-            Cards(TkernLoc).RunW = True
-            Cards(TkernLoc).NoRuns = True
-            Cards(QkernLoc).Melded = True
-            Cards(QkernLoc).RunW = True
-            Cards(QkernLoc).NoRuns = True
-            Cards(KkernLoc).Melded = True
-            Cards(KkernLoc).RunW = True
-            Cards(KkernLoc).NoRuns = True
-            Cards(JkernLoc).Melded = True
-            Cards(JkernLoc).RunW = True
-            Cards(JkernLoc).NoRuns = True
-            Cards(AkernLoc).Melded = True
-            Cards(AkernLoc).RunW = True
-            Cards(AkernLoc).NoRuns = True
+        If Jloc = 0 Or Qloc = 0 Or Kloc = 0 Or Tloc = 0 _
+        Or Aloc = 0 Then Return False
+        If Aloc > 0 And Tloc > 0 And Qloc > 0 And Kloc > 0 And Jloc > 0 Then
+            Cards(Jloc).Melded = True
+            Cards(Jloc).RunW = True
+            Cards(Jloc).NoRuns = True
+            Cards(Qloc).Melded = True
+            Cards(Qloc).RunW = True
+            Cards(Qloc).NoRuns = True
+            Cards(Kloc).Melded = True
+            Cards(Kloc).RunW = True
+            Cards(Kloc).NoRuns = True
+            Cards(Tloc).Melded = True
+            Cards(Tloc).RunW = True
+            Cards(Tloc).NoRuns = True
+            Cards(Aloc).Melded = True
+            Cards(Aloc).RunW = True
+            Cards(Aloc).NoRuns = True
             SortSeqW()
             ScoreLastMeld(2) = 250
             ShowScoresMelds(Players.Winston)

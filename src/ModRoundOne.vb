@@ -159,7 +159,7 @@ Module ModRoundOne
     <CodeAnalysis.SuppressMessage("Microsoft.Performance", "CA1811")>
     Public Sub Round1()
         Dim Idx As Short
-        Dim Winston10 As Short
+        Dim LastStockCard As Short
         If GameStarted = False Then Exit Sub
         Do
             NumTricks += 1
@@ -205,11 +205,11 @@ Module ModRoundOne
             If Not GameStarted Then NumTricks = 24
         Loop Until NumTricks = 24 'Stop after 24 tricks played
         ' This keeps the highest index still in the deck. It stays 0 if no card remains there.
-        Winston10 = 0 'Store location of last stock card
+        LastStockCard = 0 'Store location of last stock card
         For Idx = 1 To 64
             If Cards(Idx).Where = Position.InDeck Then
                 TheCards(Idx).Image = Cards(Idx).CardImage
-                Winston10 = Idx
+                LastStockCard = Idx
             End If
         Next Idx
         NumStock = 0 'Clear stock number
@@ -219,16 +219,16 @@ Module ModRoundOne
         If PlayingFirst = Players.Player Then
             ScoreLastTrick(Players.Player) = 10
             ShowScoresTricks(Players.Player)
-            Result = MBox(My.Settings.PName & " won the last trick and receives the last Stock Card which is " & (Cards(Winston10).Name) & " scoring 10 points for the win.", "Right", "", "", 2, "Won last trick")
-            Cards(Winston10).Where = Position.inHandP
+            Result = MBox(My.Settings.PName & " won the last trick and receives the last Stock Card which is " & (Cards(LastStockCard).Name) & " scoring 10 points for the win.", "Right", "", "", 2, "Won last trick")
+            Cards(LastStockCard).Where = Position.inHandP
             WhichSortP()  'Player wins reset to have play
             Cards(UpCard).Where = Position.inHandW
             SortC()
         Else
             ScoreLastTrick(Players.Winston) = 10
             ShowScoresTricks(Players.Winston)
-            Result = MBox("Winston won the last trick and receives the last Stock Card which is " & Cards(Winston10).Name & " scoring 10 points for the win.", "Right", "", "", 2, "Lost last trick")
-            Cards(Winston10).Where = Position.inHandW 'Winston has last stock card
+            Result = MBox("Winston won the last trick and receives the last Stock Card which is " & Cards(LastStockCard).Name & " scoring 10 points for the win.", "Right", "", "", 2, "Lost last trick")
+            Cards(LastStockCard).Where = Position.inHandW 'Winston has last stock card
             SortC()
             Cards(UpCard).Where = Position.inHandP 'Player has Up Card
             WhichSortP()
