@@ -351,7 +351,7 @@ Module ModDealing
         Table.LblPlayer.Text = My.Settings.PName
         Table.ToolStripGenInfo.Text = ("Starting new game")
         NumTricks = 0
-        Table.ToolStripTricksPlayed.Text = "Tricks: " & CStr(NumTricks)
+        Table.ToolStripTricksPlayed.Text = "Tricks: " & NumTricks
         Table.ToolStripTrumps.Text = "No Trumps"
         Table.ToolStripTrumps.Image = My.Resources.NT
         PlayerMelding = False
@@ -360,7 +360,7 @@ Module ModDealing
         AlreadyMeldedDoubleBZP = False
         AlreadyMeldedDoubleBZW = False
         NumStock = 0
-        Table.LblStock.Text = " Stock: " & CStr(NumStock)
+        Table.LblStock.Text = " Stock: " & NumStock
         PlayersTurn = False
         PlayingFirst = Players.NoBody
         RoundOne = False
@@ -485,7 +485,7 @@ Module ModDealing
         ' 64 cards minus the 16 dealt leaves 48. This count includes the turned-up trump, which
         ' PlaceStock skipped because its Where is TheTrumpCard.
         NumStock = 48
-        Table.LblStock.Text = "Stock: " & CStr(NumStock)
+        Table.LblStock.Text = "Stock: " & NumStock
         Table.CmdSort.Visible = True
         ' A turned-up seven gives the dealer 10, recorded as a trick score, and the card is
         ' flagged Melded.
@@ -505,7 +505,7 @@ Module ModDealing
                 PauseIt()
             End If
         End If
-        Table.ToolStripRoundNo.Text = "Round: " & CStr(1)
+        Table.ToolStripRoundNo.Text = "Round: 1"
         ' The non-dealer leads. PlayersTurn and the hand cursor are set only when the player
         ' leads.
         If Dealer = Players.Player Then

@@ -379,9 +379,9 @@ ByVal WhatSuit As Suits) As Boolean
         ' Player 1100 and Winston 1050, the target becomes 1250 and neither wins yet.
         If RoundTwo = True Then
             If TotalScore(Players.Player) >=
-                      CDbl(My.Settings.TargetScore) And
+                      My.Settings.TargetScore And
                       TotalScore(Players.Winston) >=
-                        CDbl(My.Settings.TargetScore) Then
+                        My.Settings.TargetScore Then
                 My.Settings.TargetScore += 250
                 My.Settings.Save()
                 Table.ToolStripTarget.Text = "Target Score:- " &
@@ -390,14 +390,14 @@ ByVal WhatSuit As Suits) As Boolean
                                     "Right", "", "", 2, "Game drawn this round.")
             End If
             If TotalScore(Players.Player) >=
-                        CDbl(My.Settings.TargetScore) And
+                        My.Settings.TargetScore And
                         TotalScore(Players.Winston) <
-                        CDbl(My.Settings.TargetScore) Then
+                        My.Settings.TargetScore Then
                 AWinForP()
             ElseIf TotalScore(Players.Winston) >=
-                        CDbl(My.Settings.TargetScore) And
+                        My.Settings.TargetScore And
                         TotalScore(Players.Player) <
-                        CDbl(My.Settings.TargetScore) Then
+                        My.Settings.TargetScore Then
                 AWinforC()
             End If
         End If
@@ -408,7 +408,7 @@ ByVal WhatSuit As Suits) As Boolean
         ' to exit.
         My.Settings.NumGamesWonP += 1
         My.Settings.Save()
-        Result = MBox("" & My.Settings.PName &
+        Result = MBox(My.Settings.PName &
                            " well done, you won that game with points " &
                           TotalScore(Players.Player) & " against " &
                          TotalScore(Players.Winston) & " for Winston. Click on 'Play Again ' or 'Exit'.",
@@ -427,7 +427,7 @@ ByVal WhatSuit As Suits) As Boolean
         If Not GameStarted Then Exit Sub
         My.Settings.NumGamesWonW += 1
         My.Settings.Save()
-        Result = MBox("" & My.Settings.PName &
+        Result = MBox(My.Settings.PName &
                        " sadly, you lost that game with points " &
                       TotalScore(Players.Player) & " against " &
                      TotalScore(Players.Winston) & " for Winston. Click on 'Play Again ' or 'Exit'.",

@@ -247,7 +247,7 @@ Module ModMeldingWin
         For I As Short = 1 To 64
             If Cards(I).Where = Position.inHandW AndAlso _
                 (Cards(I).Rank = TheValue And Cards(I).NoFours = False) Then
-                CardCounter += CType(1, Byte)
+                CardCounter += 1
                 ' A 64-card pack can hold up to eight of a rank, so counting stops once four are
                 ' seen.
                 If CardCounter >= 4 Then Exit For

@@ -186,7 +186,7 @@ Module ModPlayRoundTwo
         If GameStarted = False Then Exit Sub
         Do
             NumTricks += 1
-            Table.ToolStripTricksPlayed.Text = "Tricks " & CStr(NumTricks)
+            Table.ToolStripTricksPlayed.Text = "Tricks " & NumTricks
             If PlayingFirst = Players.Player Then
                 Table.ToolStripGenInfo.Text = My.Settings.PName & " your lead, please click card to play."
                 PlayersTurn = True
@@ -215,7 +215,7 @@ Module ModPlayRoundTwo
                 ' TotalScore(2) in the messages below.
                 ScoreLastTrick(1) = GetTrickScores()
                 ShowScoresTricks(Players.Player)
-                UpdateStatus(My.Settings.PName & " won trick with points " & CStr(ScoreLastTrick(1)), 1)
+                UpdateStatus(My.Settings.PName & " won trick with points " & ScoreLastTrick(1), 1)
                 UpdateStatus("========", 1)
                 MoveWinCards(Players.Player)
                 PlayersTurn = True 'Player leads next
@@ -225,7 +225,7 @@ Module ModPlayRoundTwo
             Else
                 ScoreLastTrick(2) = GetTrickScores()
                 ShowScoresTricks(Players.Winston)
-                UpdateStatus("Winston won trick with points " & CStr(ScoreLastTrick(2)), 1)
+                UpdateStatus("Winston won trick with points " & ScoreLastTrick(2), 1)
                 UpdateStatus("========", 1)
                 MoveWinCards(Players.Winston)
                 PlayersTurn = False  'Winston leads next
@@ -239,19 +239,19 @@ Module ModPlayRoundTwo
         If GameStarted = False Then Exit Sub 'If score reached game marked as ended
         ' The three comparisons cover every case, and each one clears the table and leaves.
         If TotalScore(1) > TotalScore(2) Then
-            TrickMes = My.Settings.PName & " game not over, but you are in the lead with " & CStr(TotalScore(1)) & " against " & CStr(TotalScore(2)) & " for Winston"
+            TrickMes = My.Settings.PName & " game not over, but you are in the lead with " & TotalScore(1) & " against " & TotalScore(2) & " for Winston"
             Result = MBox(TrickMes, "Goody", "", "", 2, My.Settings.PName & " you are ahead.")
             ClearItAll()
             Exit Sub
         End If
         If TotalScore(1) < TotalScore(2) Then
-            TrickMes = My.Settings.PName & " game not over, but you have lost the lead with points " & CStr(TotalScore(1)) & " against " & CStr(TotalScore(2)) & " for Winston"
+            TrickMes = My.Settings.PName & " game not over, but you have lost the lead with points " & TotalScore(1) & " against " & TotalScore(2) & " for Winston"
             Result = MBox(TrickMes, "Oh Dear", "", "", 2, My.Settings.PName & " you are losing.")
             ClearItAll()
             Exit Sub
         End If
         If TotalScore(1) = TotalScore(2) Then
-            TrickMes = My.Settings.PName & " game not over, but you are neck and neck with Winston " & CStr(TotalScore(1)) & " against " & CStr(TotalScore(2)) & " for Winston"
+            TrickMes = My.Settings.PName & " game not over, but you are neck and neck with Winston " & TotalScore(1) & " against " & TotalScore(2) & " for Winston"
             Result = MBox(TrickMes, "Right", "", "", 2, " you are neck and neck.")
             ClearItAll()
             Exit Sub

@@ -163,7 +163,7 @@ Module ModRoundOne
         If GameStarted = False Then Exit Sub
         Do
             NumTricks += 1
-            Table.ToolStripTricksPlayed.Text = "Tricks " & CStr(NumTricks)
+            Table.ToolStripTricksPlayed.Text = "Tricks " & NumTricks
             If PlayingFirst = Players.Player Then
                 Table.ToolStripGenInfo.Text = My.Settings.PName & " please click card you wish to play."
                 PlayersTurn = True

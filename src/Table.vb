@@ -101,7 +101,7 @@ Public Class Table
         Randomize()
         ' Rnd(1) is in [0, 1), so Rnd + 1 is in [1, 2), and CInt rounds it to 1 or 2. For example,
         ' 1.3 gives 1 and 1.7 gives 2, so either value of Dealer is about equally likely.
-        Dealer = CInt(CSng(Rnd(1) + 1))
+        Dealer = CInt(Rnd(1) + 1)
 
     End Sub
     Sub SortPlacePack()
@@ -274,7 +274,7 @@ Public Class Table
     End Sub
 
     Private Sub ShowStatisticsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowStatisticsToolStripMenuItem.Click
-        Result = MBox("" & My.Settings.PName & " you have won a total of " & My.Settings.NumGamesWonP & " games against Winston with " & My.Settings.NumGamesWonW & " games won. ", "Right", "", "", 2, "Games won and lost statistics.")
+        Result = MBox(My.Settings.PName & " you have won a total of " & My.Settings.NumGamesWonP & " games against Winston with " & My.Settings.NumGamesWonW & " games won. ", "Right", "", "", 2, "Games won and lost statistics.")
     End Sub
 
     Private Sub EraseStatisticsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EraseStatisticsToolStripMenuItem.Click
