@@ -376,9 +376,7 @@ Module ModDealing
     End Sub
 
     Sub DealCards()
-        Dim NC As Short
         DelayMS = My.Settings.Speed + 100
-        NC = 34
         GameStarted = True
         Table.LblStock.Visible = True
         ' The dealer alternates every hand. The first hand's dealer depends on whatever value

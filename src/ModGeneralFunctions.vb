@@ -4,8 +4,7 @@ Module ModGeneralFunctions
     ''' has Where = InDeck, so callers must check the stock first.
     ''' </summary>
     Public Function GetSingleCard() As Integer
-        Dim Found As Object = False
-        Do While Not Found
+        Do
             Randomize()
             GetSingleCard = CInt(Int(Rnd() * 64) + 1)
             If Cards(GetSingleCard).Where = Position.InDeck Then Return GetSingleCard
@@ -311,12 +310,10 @@ ByVal WhatSuit As Suits) As Boolean
     End Sub
     Public Sub WhoWonTrick()
         If Not GameStarted Then Exit Sub
-        Dim Score As Short = 0
         If CheckWinner() = Players.Player Then
-            Score = GetTrickScores()
             ' Set just before ShowScoresTricks adds it to the totals, and zeroed below once the
             ' trick is finished.
-            ScoreLastTrick(Players.Player) = Score
+            ScoreLastTrick(Players.Player) = GetTrickScores()
             ShowScoresTricks(Players.Player)
             UpdateStatus(My.Settings.PName &
                     " won trick with points " & ScoreLastTrick(Players.Player))
@@ -337,8 +334,7 @@ ByVal WhatSuit As Suits) As Boolean
                 Application.DoEvents()
             Loop Until PlayerMelding = False
         Else
-            Score = GetTrickScores()
-            ScoreLastTrick(Players.Winston) = Score
+            ScoreLastTrick(Players.Winston) = GetTrickScores()
             ShowScoresTricks(Players.Winston)
             UpdateStatus("Winston won trick with points " & ScoreLastTrick(Players.Winston))
             UpdateStatus("========")

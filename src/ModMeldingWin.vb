@@ -126,7 +126,6 @@ Module ModMeldingWin
         'make marriage
         Dim Kloc As Short
         Dim Qloc As Short
-        Dim MarrDone As Boolean = False
 
         For I As Short = 1 To 64
             If Cards(I).Where = Position.inHandW AndAlso _
@@ -179,7 +178,7 @@ Module ModMeldingWin
                 Return True
             End If
         End If
-        Return MarrDone
+        Return False
     End Function
 
 #End Region

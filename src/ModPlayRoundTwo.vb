@@ -6,7 +6,6 @@ Module ModPlayRoundTwo
     Public Function LowestCardHandSuitW(ByVal WhichSuit As Suits) As Short
         'This function looks for lowest ranking card in hand and returns position
         Dim Idx As Short
-        Dim Lowest As Short = 0 'Sets lowest value to zero
         For Idx = 1 To 64 'cycles thrugh deck to find lowest card
             If Cards(Idx).Where = Position.inHandW And Cards(Idx).Suit = WhichSuit And Cards(Idx).Rank = Ranks.Seven Then
                 Return Idx
@@ -49,7 +48,7 @@ Module ModPlayRoundTwo
         Next Idx
         ' Returns 0 when no card of WhichSuit is in Winston's hand, so the caller must know such a
         ' card is held.
-        Return Lowest 'Should never get to here
+        Return 0 'Should never get to here
     End Function
     ''' <summary>
     ''' Same rank order as LowestCardHandSuitW, but across all suits. With several cards of the
@@ -58,7 +57,6 @@ Module ModPlayRoundTwo
     Public Function LowestCardHandW() As Short
         'This function looks for lowest ranking card in hand and returns position
         Dim Idx As Short
-        Dim Lowest As Short = 0 'Sets lowest value to zero
         For Idx = 1 To 64 'cycles thrugh deck to find lowest card
             If Cards(Idx).Where = Position.inHandW And Cards(Idx).Rank = Ranks.Seven Then
                 Return Idx
@@ -100,12 +98,9 @@ Module ModPlayRoundTwo
             End If
         Next Idx
         ' Returns 0 only when Winston's hand is empty.
-        Return Lowest 'Should never get to here
+        Return 0 'Should never get to here
     End Function
     Public Function FindCardPlayRnd2() As Short
-        Dim Card As Short
-        Dim TempScore As Short = 0 'For number of scoring cards
-        Card = 0
         ' Winston leads with the ace of trumps first, then any ace, then a ten whose two paired
         ' positions are not in the player's hand, and only then his lowest card.
         If PlayingFirst = Players.Winston Then
