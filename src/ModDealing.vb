@@ -311,31 +311,30 @@ Module ModDealing
         Next
         EventsList.RTBEvents.Clear()
         With Table
-            ' Per-hand scores are cleared every hand. Index 1 is the player and index 2 is
-            ' Winston, as in the labels.
-            ScoreLastMeld(1) = 0
+            ' Per-hand scores are cleared every hand.
+            ScoreLastMeld(Players.Player) = 0
             .LblLastMeldP.Text = "0"
-            ScoreLastTrick(1) = 0
+            ScoreLastTrick(Players.Player) = 0
             .LblLastTrickP.Text = "0"
-            TotalTrickScores(1) = 0
+            TotalTrickScores(Players.Player) = 0
             .LblTotalTricksP.Text = "0"
-            TotalMeldScores(1) = 0
+            TotalMeldScores(Players.Player) = 0
             .LblTotalMeldsP.Text = "0"
 
-            ScoreLastMeld(2) = 0
+            ScoreLastMeld(Players.Winston) = 0
             .LblLastMeldW.Text = "0"
-            ScoreLastTrick(2) = 0
+            ScoreLastTrick(Players.Winston) = 0
             .LblLastTrickW.Text = "0"
-            TotalTrickScores(2) = 0
+            TotalTrickScores(Players.Winston) = 0
             .LblTotTricksW.Text = "0"
-            TotalMeldScores(2) = 0
+            TotalMeldScores(Players.Winston) = 0
             .LblTotalMeldsW.Text = "0"
 
             ' Game totals are zeroed only while GameStarted is False. DealCards sets it to True,
             ' so totals carry over between hands.
             If GameStarted = False Then
-                TotalScore(1) = 0
-                TotalScore(2) = 0
+                TotalScore(Players.Player) = 0
+                TotalScore(Players.Winston) = 0
                 .LblGameScoreP.Text = "0"
                 .LblGameScoreW.Text = "0"
             End If
@@ -490,15 +489,15 @@ Module ModDealing
         If Cards(UpCard).Rank = Ranks.Seven Then
             Cards(UpCard).Melded = True
             If (Dealer = Players.Player) Then
-                ScoreLastTrick(1) = 10
+                ScoreLastTrick(Players.Player) = 10
                 ShowScoresTricks(Players.Player)
-                UpdateStatus(My.Settings.PName & " turns up a 7 - Score: " & ScoreLastTrick(1), 1)
+                UpdateStatus(My.Settings.PName & " turns up a 7 - Score: " & ScoreLastTrick(Players.Player), 1)
                 UpdateStatus("======", 1)
                 PauseIt()
             Else
-                ScoreLastTrick(2) = 10
+                ScoreLastTrick(Players.Winston) = 10
                 ShowScoresTricks(Players.Winston)
-                UpdateStatus("Winston turns up a 7 - Score: " & ScoreLastTrick(2), 1)
+                UpdateStatus("Winston turns up a 7 - Score: " & ScoreLastTrick(Players.Winston), 1)
                 UpdateStatus("======", 1)
                 PauseIt()
             End If

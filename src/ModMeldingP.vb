@@ -114,28 +114,28 @@ Module ModMeldingP
             ' kings 80, queens 60 and jacks 40.
             Select Case TheRank
                 Case Ranks.Ace
-                    ScoreLastMeld(1) = 100
+                    ScoreLastMeld(Players.Player) = 100
                     ShowScoresMelds(Players.Player)
                     UpdateStatus(My.Settings.PName & " receives 100 for 4 Aces.", 1)
                     UpdateStatus("========", 1)
                     WhichSortP()
                     Return True
                 Case Ranks.King
-                    ScoreLastMeld(1) = 80
+                    ScoreLastMeld(Players.Player) = 80
                     ShowScoresMelds(Players.Player)
                     UpdateStatus(My.Settings.PName & " receives 80 for 4 Kings.", 1)
                     UpdateStatus("========", 1)
                     WhichSortP()
                     Return True
                 Case Ranks.Queen
-                    ScoreLastMeld(1) = 60
+                    ScoreLastMeld(Players.Player) = 60
                     ShowScoresMelds(Players.Player)
                     UpdateStatus(My.Settings.PName & " receives 60 for 4 Queens.", 1)
                     UpdateStatus("========", 1)
                     WhichSortP()
                     Return True
                 Case Ranks.Jack
-                    ScoreLastMeld(1) = 40
+                    ScoreLastMeld(Players.Player) = 40
                     ShowScoresMelds(Players.Player)
                     UpdateStatus(My.Settings.PName & " receives 40 for 4 Jacks.", 1)
                     UpdateStatus("========", 1)
@@ -206,19 +206,19 @@ Module ModMeldingP
 
             ' A marriage in trumps scores 40; in any other suit it scores 20.
             If TheSuit = Trumps Then
-                ScoreLastMeld(1) = 40
+                ScoreLastMeld(Players.Player) = 40
                 ShowScoresMelds(Players.Player)
                 UpdateStatus(My.Settings.PName & " melded Marriage for 40 points.", 1)
                 UpdateStatus("========", 1)
-                ScoreLastMeld(1) = 0
+                ScoreLastMeld(Players.Player) = 0
                 WhichSortP()
                 Return True
             Else
-                ScoreLastMeld(1) = 20
+                ScoreLastMeld(Players.Player) = 20
                 ShowScoresMelds(Players.Player)
                 UpdateStatus(My.Settings.PName & " melded Marriage for 20 points.", 1)
                 UpdateStatus("========", 1)
-                ScoreLastMeld(1) = 0
+                ScoreLastMeld(Players.Player) = 0
                 WhichSortP()
                 Return True
             End If
@@ -256,9 +256,9 @@ Module ModMeldingP
             TheCards(UpCard).Location = New Point(264, 498)
             TheCards(UpCard).BringToFront()
             PauseIt()
-            ScoreLastMeld(1) = 10
+            ScoreLastMeld(Players.Player) = 10
             ShowScoresMelds(Players.Player)
-            ScoreLastMeld(1) = 0
+            ScoreLastMeld(Players.Player) = 0
             WhichSortP()
             PlaceStock()
             UpCard = ChosenDix
@@ -277,9 +277,9 @@ Module ModMeldingP
             PauseIt()
             UpdateStatus(My.Settings.PName & " melded Dix for 10 points.", 1)
             UpdateStatus("========", 1)
-            ScoreLastMeld(1) = 10
+            ScoreLastMeld(Players.Player) = 10
             ShowScoresMelds(Players.Player)
-            ScoreLastMeld(1) = 0
+            ScoreLastMeld(Players.Player) = 0
             WhichSortP()
             Return True
         End If
@@ -327,9 +327,9 @@ Module ModMeldingP
             Cards(ChosenQ).SingleBZP = True
             AlreadyMeldedSingleBZP = True
             SortBeziqueP()
-            ScoreLastMeld(1) = 40
+            ScoreLastMeld(Players.Player) = 40
             ShowScoresMelds(Players.Player)
-            ScoreLastMeld(1) = 0
+            ScoreLastMeld(Players.Player) = 0
             UpdateStatus(My.Settings.PName & " melded Bezique for 40 points.", 1)
             UpdateStatus("========", 1)
             Return True
@@ -361,7 +361,7 @@ Module ModMeldingP
                     Cards(Q1).NoPin = True
                     SortBeziqueP()
                     WhichSortP()
-                    ScoreLastMeld(1) = 500
+                    ScoreLastMeld(Players.Player) = 500
                     ShowScoresMelds(Players.Player)
                     UpdateStatus(My.Settings.PName & " scores 500 for Double Bezique", 1)
                     UpdateStatus("========", 1)
@@ -427,11 +427,11 @@ Module ModMeldingP
             Cards(A).RunP = True
             Cards(A).NoRuns = True
             SortSeqP()
-            ScoreLastMeld(1) = 250
+            ScoreLastMeld(Players.Player) = 250
             ShowScoresMelds(Players.Player)
             UpdateStatus(My.Settings.PName & " scores 250 for a Sequence.", 1)
             UpdateStatus("========", 1)
-            ScoreLastMeld(1) = 0 : WhichSortP() : Return True
+            ScoreLastMeld(Players.Player) = 0 : WhichSortP() : Return True
         End If
     End Function
     Public Sub SortSeqP() 'after melding - sort the Run cards

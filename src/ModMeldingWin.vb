@@ -61,11 +61,11 @@ Module ModMeldingWin
             TheCards(UpCard).Location = New Point(297, 149)
             TheCards(UpCard).BringToFront()
             PauseIt()
-            ' ScoreLastMeld(2) holds Winston's pending meld score. It is set, shown, then cleared,
+            ' ScoreLastMeld(Players.Winston) holds Winston's pending meld score. It is set, shown, then cleared,
             ' so the next meld starts from zero.
-            ScoreLastMeld(2) = 10
+            ScoreLastMeld(Players.Winston) = 10
             ShowScoresMelds(Players.Winston)
-            ScoreLastMeld(2) = 0
+            ScoreLastMeld(Players.Winston) = 0
             SortC()
             PlaceStock()
             UpCard = DixLocW
@@ -83,9 +83,9 @@ Module ModMeldingWin
         PauseIt()
         UpdateStatus("Winston melded Dix for 10 points.", 1)
         UpdateStatus("========", 1)
-        ScoreLastMeld(2) = 10
+        ScoreLastMeld(Players.Winston) = 10
         ShowScoresMelds(Players.Winston)
-        ScoreLastMeld(2) = 0
+        ScoreLastMeld(Players.Winston) = 0
         SortC()
         Return True
     End Function
@@ -161,19 +161,19 @@ Module ModMeldingWin
             Cards(Kloc).NoMarriage = True
             SortMarriageW()
             If TheSuit = Trumps Then
-                ScoreLastMeld(2) = 40
+                ScoreLastMeld(Players.Winston) = 40
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston melded Marriage for 40 points.", 1)
                 UpdateStatus("========", 1)
-                ScoreLastMeld(2) = 0
+                ScoreLastMeld(Players.Winston) = 0
                 SortC()
                 Return True
             Else
-                ScoreLastMeld(2) = 20
+                ScoreLastMeld(Players.Winston) = 20
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston melded Marriage for 20 points.", 1)
                 UpdateStatus("========", 1)
-                ScoreLastMeld(2) = 0
+                ScoreLastMeld(Players.Winston) = 0
                 SortC()
                 Return True
             End If
@@ -313,28 +313,28 @@ Module ModMeldingWin
         SortFoursW()
         Select Case TheValue
             Case Ranks.Ace
-                ScoreLastMeld(2) = 100
+                ScoreLastMeld(Players.Winston) = 100
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston receives 100 for 4 Aces.", 1)
                 UpdateStatus("========", 1)
                 SortC()
                 Return True
             Case Ranks.King
-                ScoreLastMeld(2) = 80
+                ScoreLastMeld(Players.Winston) = 80
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston receives 80 for 4 Kings.", 1)
                 UpdateStatus("========", 1)
                 SortC()
                 Return True
             Case Ranks.Queen
-                ScoreLastMeld(2) = 60
+                ScoreLastMeld(Players.Winston) = 60
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston receives 60 for 4 Queens.", 1)
                 UpdateStatus("========", 1)
                 SortC()
                 Return True
             Case Ranks.Jack
-                ScoreLastMeld(2) = 40
+                ScoreLastMeld(Players.Winston) = 40
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston receives 40 for 4 Jacks.", 1)
                 UpdateStatus("========", 1)
@@ -463,7 +463,7 @@ Module ModMeldingWin
             Cards(Aloc).RunW = True
             Cards(Aloc).NoRuns = True
             SortSeqW()
-            ScoreLastMeld(2) = 250
+            ScoreLastMeld(Players.Winston) = 250
             ShowScoresMelds(Players.Winston)
             UpdateStatus("Winston scores 250 for a Sequence", 1)
             UpdateStatus("========", 1)
@@ -529,9 +529,9 @@ Module ModMeldingWin
             Cards(SingleQS).SingleBZW = True
             AlreadyMeldedSingleBZW = True
             SortBeziqueW()
-            ScoreLastMeld(2) = 40
+            ScoreLastMeld(Players.Winston) = 40
             ShowScoresMelds(Players.Winston)
-            ScoreLastMeld(2) = 0
+            ScoreLastMeld(Players.Winston) = 0
             UpdateStatus("Winston melded Bezique for 40 points.", 1)
             UpdateStatus("========", 1)
             Return True
@@ -571,7 +571,7 @@ Module ModMeldingWin
                 Cards(QS1).NoPin = True
                 SortBeziqueW()
                 SortC()
-                ScoreLastMeld(2) = 500
+                ScoreLastMeld(Players.Winston) = 500
                 ShowScoresMelds(Players.Winston)
                 UpdateStatus("Winston scores 500 for Double Bezique.", 1)
                 UpdateStatus("========", 1)

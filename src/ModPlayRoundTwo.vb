@@ -206,11 +206,9 @@ Module ModPlayRoundTwo
                 Do : Application.DoEvents() : Loop Until PlayersTurn = False
             End If
             If CheckWinner() = Players.Player Then
-                ' Index 1 is the player and index 2 is Winston, the same as TotalScore(1) and
-                ' TotalScore(2) in the messages below.
-                ScoreLastTrick(1) = GetTrickScores()
+                ScoreLastTrick(Players.Player) = GetTrickScores()
                 ShowScoresTricks(Players.Player)
-                UpdateStatus(My.Settings.PName & " won trick with points " & ScoreLastTrick(1), 1)
+                UpdateStatus(My.Settings.PName & " won trick with points " & ScoreLastTrick(Players.Player), 1)
                 UpdateStatus("========", 1)
                 MoveWinCards(Players.Player)
                 PlayersTurn = True 'Player leads next
@@ -218,9 +216,9 @@ Module ModPlayRoundTwo
                 Table.ToolStripGenInfo.Text = My.Settings.PName & " your turn, please click card to play"
                 PauseIt()
             Else
-                ScoreLastTrick(2) = GetTrickScores()
+                ScoreLastTrick(Players.Winston) = GetTrickScores()
                 ShowScoresTricks(Players.Winston)
-                UpdateStatus("Winston won trick with points " & ScoreLastTrick(2), 1)
+                UpdateStatus("Winston won trick with points " & ScoreLastTrick(Players.Winston), 1)
                 UpdateStatus("========", 1)
                 MoveWinCards(Players.Winston)
                 PlayersTurn = False  'Winston leads next
@@ -233,20 +231,20 @@ Module ModPlayRoundTwo
         ' TargetReached can end the game. In that case no lead message is shown.
         If GameStarted = False Then Exit Sub 'If score reached game marked as ended
         ' The three comparisons cover every case, and each one clears the table and leaves.
-        If TotalScore(1) > TotalScore(2) Then
-            TrickMes = My.Settings.PName & " game not over, but you are in the lead with " & TotalScore(1) & " against " & TotalScore(2) & " for Winston"
+        If TotalScore(Players.Player) > TotalScore(Players.Winston) Then
+            TrickMes = My.Settings.PName & " game not over, but you are in the lead with " & TotalScore(Players.Player) & " against " & TotalScore(Players.Winston) & " for Winston"
             Result = MBox(TrickMes, "Goody", "", "", 2, My.Settings.PName & " you are ahead.")
             ClearItAll()
             Exit Sub
         End If
-        If TotalScore(1) < TotalScore(2) Then
-            TrickMes = My.Settings.PName & " game not over, but you have lost the lead with points " & TotalScore(1) & " against " & TotalScore(2) & " for Winston"
+        If TotalScore(Players.Player) < TotalScore(Players.Winston) Then
+            TrickMes = My.Settings.PName & " game not over, but you have lost the lead with points " & TotalScore(Players.Player) & " against " & TotalScore(Players.Winston) & " for Winston"
             Result = MBox(TrickMes, "Oh Dear", "", "", 2, My.Settings.PName & " you are losing.")
             ClearItAll()
             Exit Sub
         End If
-        If TotalScore(1) = TotalScore(2) Then
-            TrickMes = My.Settings.PName & " game not over, but you are neck and neck with Winston " & TotalScore(1) & " against " & TotalScore(2) & " for Winston"
+        If TotalScore(Players.Player) = TotalScore(Players.Winston) Then
+            TrickMes = My.Settings.PName & " game not over, but you are neck and neck with Winston " & TotalScore(Players.Player) & " against " & TotalScore(Players.Winston) & " for Winston"
             Result = MBox(TrickMes, "Right", "", "", 2, " you are neck and neck.")
             ClearItAll()
             Exit Sub
